@@ -80,10 +80,11 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub AnswerJustEastOfNorthIsShownAs360()
+    Public Sub AnswerJustEastOfNorthIsShownAs360AndItsDistanceUsesTheAngle()
         Using f = Shown()
             Place(f, 180, 100, 10, 30)
             Assert.Equal(360, f.BearingToTarget)
+            Assert.Equal(130, f.DistanceToTarget)
         End Using
     End Sub
 
