@@ -92,6 +92,7 @@ Public Class Form1
         Call Generiere()
         Call Berechnung(sender, e)
         Call ZeichneGrafik(g)
+        g.Dispose()
 
     End Sub
 
@@ -189,6 +190,8 @@ Public Class Form1
             Test = Convert.ToDouble(txtEingabeBearing.Text)
         Catch ex As Exception
             txtErgebnis.Text = "wrong input"
+            cmdBerechnen.Select()
+            Exit Sub
         End Try
         Try
             ' The "≥ 340" branch accepts answers across north: for a true bearing of 360, an entry
@@ -253,6 +256,9 @@ Public Class Form1
             g.DrawEllipse(KennzeichnerPen, rec)
             g.FillEllipse(Wandfarbe, rec)
         End If
+        KennzeichnerPen.Dispose()
+        KreisPen.Dispose()
+        Wandfarbe.Dispose()
 
     End Sub
 
